@@ -1,0 +1,103 @@
+Imports System.Runtime.ExceptionServices
+
+''' <summary>Shows Form1 on a thread of its own, as the program does, and reads PictureBox1 off the screen.</summary>
+Public Class Form1Tests
+    ''' <summary>
+    ''' Mono sends the work of every WindowsFormsSynchronizationContext to the first thread that made one, so
+    ''' each test thread runs the form's awaits itself in Pump; what is left when the thread ends is dropped.
+    ''' </summary>
+    Private NotInheritable Class ThreadContext
+        Inherits Threading.SynchronizationContext
+        Public ReadOnly Posted As New Concurrent.ConcurrentQueue(Of Action)
+        Public Overrides Sub Post(callback As Threading.SendOrPostCallback, state As Object)
+            Posted.Enqueue(Sub() callback(state))
+        End Sub
+    End Class
+
+    Private Shared Sub OnOwnThread(test As Action(Of Form1))
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim thread As New Threading.Thread(
+            Sub()
+                WindowsFormsSynchronizationContext.AutoInstall = False
+                Threading.SynchronizationContext.SetSynchronizationContext(New ThreadContext)
+                Try
+                    Using form As New Form1
+                        form.Show()
+                        Pump(300)
+                        test(form)
+                        form.Close()
+                    End Using
+                Catch ex As Exception
+                    failure = ExceptionDispatchInfo.Capture(ex)
+                End Try
+            End Sub)
+        thread.SetApartmentState(Threading.ApartmentState.STA)
+        thread.Start()
+        thread.Join()
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    Private Shared Sub Pump(milliseconds As Integer)
+        Dim context = DirectCast(Threading.SynchronizationContext.Current, ThreadContext)
+        Dim posted As Action = Nothing
+        Dim until = Date.Now.AddMilliseconds(milliseconds)
+        Do While Date.Now < until
+            Application.DoEvents()
+            Do While context.Posted.TryDequeue(posted)
+                posted()
+            Loop
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    Private Shared Sub Fill(form As Form1, lineType As String)
+        form.Controls("Depth").Text = "10"
+        For k = 1 To 5
+            form.Controls("Wheight" & k).Text = "3"
+        Next
+        form.Controls("Wtype").Text = lineType
+    End Sub
+
+    Private Shared Sub Click(form As Form1, name As String)
+        DirectCast(form.Controls(name), Button).PerformClick()
+        Pump(200)
+    End Sub
+
+    ''' <summary>The places of the blue pixels on PictureBox1 as the screen shows it.</summary>
+    Private Shared Function BluePixels(form As Form1) As List(Of Integer)
+        Dim box = form.Controls("PictureBox1")
+        Dim blue As New List(Of Integer)
+        Using shot As New Bitmap(box.Width, box.Height)
+            Using g = Graphics.FromImage(shot)
+                g.CopyFromScreen(box.PointToScreen(Point.Empty), Point.Empty, box.Size)
+            End Using
+            For y = 0 To shot.Height - 1
+                For x = 0 To shot.Width - 1
+                    Dim c = shot.GetPixel(x, y)
+                    If c.B > 200 AndAlso c.R < 100 AndAlso c.G < 100 Then blue.Add(y * shot.Width + x)
+                Next
+            Next
+        End Using
+        Return blue
+    End Function
+
+    <Fact>
+    Public Sub Button2DrawsAndAnimatesTheMeshOfEachLineType()
+        Dim counts As New Dictionary(Of String, Integer)
+        For Each lineType In {"1", "2", "3"}
+            OnOwnThread(
+                Sub(form)
+                    Assert.Empty(BluePixels(form))
+                    Fill(form, lineType)
+                    Click(form, "Button2")
+                    Dim first = BluePixels(form)
+                    counts(lineType) = first.Count
+                    Pump(1200)
+                    Assert.False(first.SequenceEqual(BluePixels(form)), "the frame did not move")
+                End Sub)
+        Next
+        Assert.InRange(counts("1"), 5000, Integer.MaxValue)
+        Assert.InRange(counts("2"), 5000, Integer.MaxValue)
+        Assert.InRange(counts("3"), Math.Max(counts("1"), counts("2")) + 1, Integer.MaxValue)
+    End Sub
+End Class
