@@ -29,6 +29,7 @@ Partial Class Form1
         Me.Depth = New System.Windows.Forms.TextBox()
         Me.Wheight1 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Label13 = New System.Windows.Forms.Label()
@@ -130,10 +131,23 @@ Partial Class Form1
         Me.Button2.Location = New System.Drawing.Point(429, 33)
         Me.Button2.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(73, 22)
+        Me.Button2.Size = New System.Drawing.Size(73, 28)
         Me.Button2.TabIndex = 17
         Me.Button2.Text = "波動顯示"
         Me.Button2.UseVisualStyleBackColor = False
+        '
+        'Button1
+        '
+        Me.Button1.BackColor = System.Drawing.SystemColors.GradientActiveCaption
+        Me.Button1.Font = New System.Drawing.Font("Microsoft JhengHei UI", 10.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.Button1.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.Button1.Location = New System.Drawing.Point(506, 33)
+        Me.Button1.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(73, 28)
+        Me.Button1.TabIndex = 18
+        Me.Button1.Text = "靜態顯示"
+        Me.Button1.UseVisualStyleBackColor = False
         '
         'Label10
         '
@@ -485,6 +499,7 @@ Partial Class Form1
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Wheight1)
         Me.Controls.Add(Me.Depth)
         Me.Controls.Add(Me.Label4)
@@ -507,6 +522,7 @@ Partial Class Form1
     Friend WithEvents Depth As TextBox
     Friend WithEvents Wheight1 As TextBox
     Friend WithEvents Button2 As Button
+    Friend WithEvents Button1 As Button
     Friend WithEvents Label10 As Label
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents Label13 As Label

@@ -26,7 +26,7 @@ Public Class Form1
         g = PictureBox1.CreateGraphics
     End Sub
     '按下按鈕後，執行下列動作 主程式
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Draws a single frame at time 0 with the same steps as Button2_Click, so the wave start
         ' rule only lets wave 1 contribute.
         Dim baX, baY, bbX, bbY As Integer

@@ -100,4 +100,17 @@ Public Class Form1Tests
         Assert.InRange(counts("2"), 5000, Integer.MaxValue)
         Assert.InRange(counts("3"), Math.Max(counts("1"), counts("2")) + 1, Integer.MaxValue)
     End Sub
+
+    <Fact>
+    Public Sub Button1DrawsOneStillFrame()
+        OnOwnThread(
+            Sub(form)
+                Fill(form, "1")
+                Click(form, "Button1")
+                Dim frame = BluePixels(form)
+                Assert.InRange(frame.Count, 5000, Integer.MaxValue)
+                Pump(1200)
+                Assert.Equal(frame, BluePixels(form))
+            End Sub)
+    End Sub
 End Class
