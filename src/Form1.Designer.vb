@@ -30,6 +30,7 @@ Partial Class Form1
         Me.Wheight1 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button6 = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Label13 = New System.Windows.Forms.Label()
@@ -148,6 +149,19 @@ Partial Class Form1
         Me.Button1.TabIndex = 18
         Me.Button1.Text = "靜態顯示"
         Me.Button1.UseVisualStyleBackColor = False
+        '
+        'Button6
+        '
+        Me.Button6.BackColor = System.Drawing.SystemColors.GradientActiveCaption
+        Me.Button6.Font = New System.Drawing.Font("Microsoft JhengHei UI", 10.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle))
+        Me.Button6.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.Button6.Location = New System.Drawing.Point(583, 33)
+        Me.Button6.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
+        Me.Button6.Name = "Button6"
+        Me.Button6.Size = New System.Drawing.Size(73, 28)
+        Me.Button6.TabIndex = 19
+        Me.Button6.Text = "清除"
+        Me.Button6.UseVisualStyleBackColor = False
         '
         'Label10
         '
@@ -500,6 +514,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button6)
         Me.Controls.Add(Me.Wheight1)
         Me.Controls.Add(Me.Depth)
         Me.Controls.Add(Me.Label4)
@@ -523,6 +538,7 @@ Partial Class Form1
     Friend WithEvents Wheight1 As TextBox
     Friend WithEvents Button2 As Button
     Friend WithEvents Button1 As Button
+    Friend WithEvents Button6 As Button
     Friend WithEvents Label10 As Label
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents Label13 As Label

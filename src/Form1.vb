@@ -22,7 +22,7 @@ Public Class Form1
     Dim retZ As Double
     Dim SinTheta, CosTheta, SinPhi, CosPhi As Double
 
-    Private Sub Form_Load()
+    Private Sub Form_Load() Handles MyBase.Load
         g = PictureBox1.CreateGraphics
     End Sub
     '按下按鈕後，執行下列動作 主程式
@@ -239,7 +239,7 @@ Public Class Form1
     ''' Clears the box and restores the designer defaults. Depth and the heights get a single space,
     ''' which Double.Parse rejects until they are refilled.
     ''' </summary>
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         g.Clear(SystemColors.Control)
         Depth.Text = " "
         Wheight1.Text = " "

@@ -113,4 +113,23 @@ Public Class Form1Tests
                 Assert.Equal(frame, BluePixels(form))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Button6ClearsTheBoxAndResetsTheInputs()
+        Dim names = {"Xdis", "Ydis", "Thetaa", "Phii", "Lee", "Lss", "Incident", "Wtype", "Depth", "Wheight1", "Wheight2", "Wheight3", "Wheight4", "Wheight5"}
+        OnOwnThread(
+            Sub(form)
+                Click(form, "Button6")
+                Fill(form, "3")
+                Click(form, "Button1")
+                Assert.NotEmpty(BluePixels(form))
+                For Each name In names
+                    form.Controls(name).Text = "7"
+                Next
+                Click(form, "Button6")
+                Assert.Empty(BluePixels(form))
+                Assert.Equal({"5", "5", "25", "20", "1200", "900", "0", "1", " ", " ", " ", " ", " ", " "},
+                             names.Select(Function(name) form.Controls(name).Text))
+            End Sub)
+    End Sub
 End Class
