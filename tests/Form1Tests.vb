@@ -1,6 +1,4 @@
-Imports System.Runtime.ExceptionServices
-
-''' <summary>Shows Form1 on a thread of its own, as the program does, and reads PictureBox1 off the screen.</summary>
+''' <summary>Shows Form1 on a thread of its own, fills and clicks it as a user would, and reads PictureBox1 off the screen.</summary>
 Public Class Form1Tests
     ''' <summary>
     ''' Mono sends the work of every WindowsFormsSynchronizationContext to the first thread that made one, so
@@ -15,7 +13,7 @@ Public Class Form1Tests
     End Class
 
     Private Shared Sub OnOwnThread(test As Action(Of Form1))
-        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Dim thread As New Threading.Thread(
             Sub()
                 WindowsFormsSynchronizationContext.AutoInstall = False
@@ -28,7 +26,7 @@ Public Class Form1Tests
                         form.Close()
                     End Using
                 Catch ex As Exception
-                    failure = ExceptionDispatchInfo.Capture(ex)
+                    failure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
                 End Try
             End Sub)
         thread.SetApartmentState(Threading.ApartmentState.STA)
