@@ -36,13 +36,13 @@ Public Class Wave
 
     Public Sub Soliton(ByVal H As Double, ByVal d As Double)
 
-        ' d must be nonzero; e.g. H=1, d=10 gives eps=0.1.
+        ' d and H must be positive; e.g. H=1, d=10 gives eps=0.1.
         Dim eps As Double = H / d
         Dim g As Double = 9.81 'm/s^2
 
         'ソリトンの特性値計算
         C = (1.0 + eps / 2.0 - 0.15 * eps * eps) * Math.Sqrt(g * d)
-        L = 3.8 * d * Math.Sqrt(H * d / 3.0)
+        L = 3.8 * d * Math.Sqrt(d / (3.0 * H))
         ' Uses the linear speed sqrt(g*d), not C.
         T = L / Math.Sqrt(g * d)
 

@@ -1,13 +1,13 @@
 Public Class WaveTests
     <Fact>
     Public Sub SolitonGivesSpeedLengthAndPeriodOfTheFormulas()
-        ' H=1, d=10: eps=0.1, sqrt(9.81*10)=9.904544
-        ' C=(1+0.05-0.0015)*9.904544, L=3.8*10*sqrt(10/3), T=L/9.904544
+        ' H=2, d=10: eps=0.2, sqrt(9.81*10)=9.904544
+        ' C=(1+0.1-0.006)*9.904544, L=3.8*10*sqrt(10/(3*2)), T=L/9.904544
         Dim wave As New Wave
-        wave.Soliton(1.0, 10.0)
-        Assert.Equal(10.384915, wave.C, 0.000001)
-        Assert.Equal(69.378191, wave.L, 0.000001)
-        Assert.Equal(7.004683, wave.T, 0.000001)
+        wave.Soliton(2.0, 10.0)
+        Assert.Equal(10.835572, wave.C, 0.000001)
+        Assert.Equal(49.057789, wave.L, 0.000001)
+        Assert.Equal(4.953059, wave.T, 0.000001)
     End Sub
 
     <Fact>
