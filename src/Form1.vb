@@ -18,6 +18,8 @@ Public Class Form1
     ''' the grid spacing; Label13 states the same factor of 10.
     ''' </summary>
     Dim ratio As Double = 10
+    ''' <summary>Counts the starts of 波動顯示 and the clicks that end it; a running animation stops once this moves on.</summary>
+    Dim animation As Integer
     Dim time As Double
     Dim retZ As Double
     Dim SinTheta, CosTheta, SinPhi, CosPhi As Double
@@ -30,6 +32,8 @@ Public Class Form1
         ' Draws a single frame at time 0 with the same steps as Button2_Click, so the wave start
         ' rule only lets wave 1 contribute.
         Dim baX, baY, bbX, bbY As Integer
+        animation += 1
+        g.Dispose()
         g = PictureBox1.CreateGraphics
         'XStep:x方向間隔(m) YStep:y方向間隔(m) Le:視點距離(m) Ls:觀察距離(m) Sita:入射角(+逆時針)
         'Theta:水平角 Phi:天頂角 LineType:(1:波峰線 2:波向線 3:網格線)
@@ -139,7 +143,7 @@ Public Class Form1
                 'Xe , Ye , Ze 將原座標與上面之座標旋轉Phi Theta後新的空間座標
                 xx = -(ix * CTheta - iy * STheta) : yy = -(ix * STheta + iy * CTheta)
                 Xe = -xx * SinTheta + yy * CosTheta
-                Ye = -xx * CosTheta * SinPhi - yy * SinTheta * CosPhi + retZ * SinPhi
+                Ye = -xx * CosTheta * CosPhi - yy * SinTheta * CosPhi + retZ * SinPhi
                 Ze = -xx * CosTheta * SinPhi - yy * SinTheta * SinPhi - retZ * CosPhi + Le  '調整視點使波動明顯
                 '求顯示座標Sx Sy
                 Sx = Sx0 + Ls * Xe / Ze : Sy = Sy0 - Ls * Ye / Ze
@@ -184,7 +188,7 @@ Public Class Form1
                 For j = 1 To yyy - 1
                     baX = scrX(i, j) : baY = scrY(i, j)
                     bbX = scrX(i, j + 1) : bbY = scrY(i, j + 1)
-                    If bbY < syy(bbX) Or bbY > sxx(bbX) Then
+                    If bbY < syy(i) Or bbY > sxx(i) Then
                         syy(i) = bbY : sxx(i) = bbY
                         g.DrawLine(pen, baX, baY, bbX, bbY)
                     End If
@@ -199,7 +203,7 @@ Public Class Form1
                 For i = 1 To xxx - 1
                     baX = scrX(i, j) : baY = scrY(i, j)
                     bbX = scrX(i + 1, j) : bbY = scrY(i + 1, j)
-                    If bbY < syy(bbX) Or bbY > sxx(bbX) Then
+                    If bbY < syy(j) Or bbY > sxx(j) Then
                         syy(j) = bbY : sxx(j) = bbY
                         g.DrawLine(pen, baX, baY, bbX, bbY)
                     End If
@@ -214,7 +218,7 @@ Public Class Form1
                 For j = 1 To yyy - 1
                     baX = scrX(i, j) : baY = scrY(i, j)
                     bbX = scrX(i, j + 1) : bbY = scrY(i, j + 1)
-                    If bbY < syy(bbX) Or bbY > sxx(bbX) Then
+                    If bbY < syy(i) Or bbY > sxx(i) Then
                         syy(i) = bbY : sxx(i) = bbY
                         g.DrawLine(pen, baX, baY, bbX, bbY)
                     End If
@@ -225,7 +229,7 @@ Public Class Form1
                 For i = 1 To xxx - 1
                     baX = scrX(i, j) : baY = scrY(i, j)
                     bbX = scrX(i + 1, j) : bbY = scrY(i + 1, j)
-                    If bbY < syy(bbX) Or bbY > sxx(bbX) Then
+                    If bbY < syy(j) Or bbY > sxx(j) Then
                         syy(j) = bbY : sxx(j) = bbY
                         g.DrawLine(pen, baX, baY, bbX, bbY)
                     End If
@@ -240,6 +244,7 @@ Public Class Form1
     ''' which Double.Parse rejects until they are refilled.
     ''' </summary>
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        animation += 1
         g.Clear(SystemColors.Control)
         Depth.Text = " "
         Wheight1.Text = " "
@@ -260,6 +265,8 @@ Public Class Form1
     '波動連續顯示
     Private Async Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim baX, baY, bbX, bbY As Integer
+        animation += 1
+        g.Dispose()
         ' CreateGraphics draws straight onto the control and nothing is kept, so a repaint of the
         ' box erases the frame until the next pass draws it.
         g = PictureBox1.CreateGraphics
@@ -343,7 +350,9 @@ Public Class Form1
         ' Each frame moves time on by one eighth of the first wave's period. With T1=8 every frame
         ' adds 1, and the 500 ms delay shows one frame per half second.
         Dim timee1 = Ttt1 / 8.0  '將週期分成8份避免迴圈時間過長
-        ' The loop has no exit condition; time only wraps at the restart rule at the bottom.
+        ' The loop ends when the form is gone or another click moves animation on; time wraps at
+        ' the restart rule at the bottom.
+        Dim thisAnimation = animation
         Do
 
             For ix = 0 To wid Step XStep
@@ -384,7 +393,7 @@ Public Class Form1
                     'Xe , Ye , Ze 將原座標與上面之座標旋轉Phi Theta後新的空間座標
                     xx = -(ix * CTheta - iy * STheta) : yy = -(ix * STheta + iy * CTheta)
                     Xe = -xx * SinTheta + yy * CosTheta
-                    Ye = -xx * CosTheta * SinPhi - yy * SinTheta * CosPhi + retZ * SinPhi
+                    Ye = -xx * CosTheta * CosPhi - yy * SinTheta * CosPhi + retZ * SinPhi
                     ' Ze is the divisor of the perspective step below, so Le has to keep it above
                     ' zero across the whole grid.
                     Ze = -xx * CosTheta * SinPhi - yy * SinTheta * SinPhi - retZ * CosPhi + Le  '調整視點使波動明顯
@@ -434,8 +443,8 @@ Public Class Form1
                         baX = scrX(i, j) : baY = scrY(i, j)
                         bbX = scrX(i, j + 1) : bbY = scrY(i, j + 1)
                         ' The segment is drawn when its end bbY lies above the syy mark or below
-                        ' the sxx mark kept for screen column bbX.
-                        If bbY < syy(bbX) Or bbY > sxx(bbX) Then
+                        ' the sxx mark kept for grid line i.
+                        If bbY < syy(i) Or bbY > sxx(i) Then
                             syy(i) = bbY : sxx(i) = bbY
                             g.DrawLine(pen, baX, baY, bbX, bbY)
                         End If
@@ -450,7 +459,7 @@ Public Class Form1
                     For i = 1 To xxx - 1
                         baX = scrX(i, j) : baY = scrY(i, j)
                         bbX = scrX(i + 1, j) : bbY = scrY(i + 1, j)
-                        If bbY < syy(bbX) Or bbY > sxx(bbX) Then
+                        If bbY < syy(j) Or bbY > sxx(j) Then
                             syy(j) = bbY : sxx(j) = bbY
                             g.DrawLine(pen, baX, baY, bbX, bbY)
                         End If
@@ -465,7 +474,7 @@ Public Class Form1
                     For j = 1 To yyy - 1
                         baX = scrX(i, j) : baY = scrY(i, j)
                         bbX = scrX(i, j + 1) : bbY = scrY(i, j + 1)
-                        If bbY < syy(bbX) Or bbY > sxx(bbX) Then
+                        If bbY < syy(i) Or bbY > sxx(i) Then
                             syy(i) = bbY : sxx(i) = bbY
                             g.DrawLine(pen, baX, baY, bbX, bbY)
                         End If
@@ -476,7 +485,7 @@ Public Class Form1
                     For i = 1 To xxx - 1
                         baX = scrX(i, j) : baY = scrY(i, j)
                         bbX = scrX(i + 1, j) : bbY = scrY(i + 1, j)
-                        If bbY < syy(bbX) Or bbY > sxx(bbX) Then
+                        If bbY < syy(j) Or bbY > sxx(j) Then
                             syy(j) = bbY : sxx(j) = bbY
                             g.DrawLine(pen, baX, baY, bbX, bbY)
                         End If
@@ -488,11 +497,12 @@ Public Class Form1
             ' stays up during the wait and is erased only afterwards, so clearing before the delay
             ' would leave the box blank.
             Await Task.Delay(500)
+            If thisAnimation <> animation Or IsDisposed Then Exit Do
             g.Clear(SystemColors.Control)
             time += timee1
-            ' Restart rule: time returns to 0 once it lies within 1 of 2*T1+T2+T3+T4+T5. That is
-            ' the start of wave 5, plus T5, plus one more T1.
-            If Math.Abs(time - (2 * Ttt1 + Ttt2 + Ttt3 + Ttt4 + Ttt5)) < 1 Then time = 0
+            ' Restart rule: time returns to 0 once it comes within 1 of 2*T1+T2+T3+T4+T5 or passes
+            ' it. That is the start of wave 5, plus T5, plus one more T1.
+            If time > 2 * Ttt1 + Ttt2 + Ttt3 + Ttt4 + Ttt5 - 1 Then time = 0
         Loop
 
     End Sub

@@ -61,6 +61,11 @@ Public Class Form1Tests
         Pump(200)
     End Sub
 
+    ''' <summary>The animation clock of Form1, in seconds.</summary>
+    Private Shared Function Time(form As Form1) As Double
+        Return CDbl(GetType(Form1).GetField("time", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form))
+    End Function
+
     ''' <summary>The places of the blue pixels on PictureBox1 as the screen shows it.</summary>
     Private Shared Function BluePixels(form As Form1) As List(Of Integer)
         Dim box = form.Controls("PictureBox1")
@@ -97,6 +102,45 @@ Public Class Form1Tests
         Assert.InRange(counts("1"), 5000, Integer.MaxValue)
         Assert.InRange(counts("2"), 5000, Integer.MaxValue)
         Assert.InRange(counts("3"), Math.Max(counts("1"), counts("2")) + 1, Integer.MaxValue)
+        ' At a horizontal angle of 135 degrees part of the grid projects left of the box.
+        OnOwnThread(
+            Sub(form)
+                Fill(form, "3")
+                form.Controls("Thetaa").Text = "135"
+                Click(form, "Button2")
+                Assert.InRange(BluePixels(form).Count, 5000, Integer.MaxValue)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Button2RunsOneAnimationThatRestartsAndStopsWithTheForm()
+        OnOwnThread(
+            Sub(form)
+                ' d=20, H1=0.1 and H2...H5=20: T1=44.30 s, so each frame moves time on by 5.54 s, and
+                ' T2...T5=3.13 s, so the train restarts once time passes 2*T1+4*T2-1=100.13 s. The
+                ' frames at 99.68 s and 105.22 s both lie more than 1 s from 101.13 s.
+                Fill(form, "1")
+                form.Controls("Depth").Text = "20"
+                form.Controls("Wheight1").Text = "0.1"
+                For k = 2 To 5
+                    form.Controls("Wheight" & k).Text = "20"
+                Next
+                Click(form, "Button2")
+                Click(form, "Button2")
+                Pump(1200)
+                Assert.InRange(Time(form), 5.0, 12.0)
+                Dim last = Time(form)
+                For wait = 1 To 200
+                    Pump(100)
+                    If Time(form) < last Then Exit For
+                    last = Time(form)
+                Next
+                Assert.InRange(last, 99.0, 100.0)
+                form.Close()
+                last = Time(form)
+                Pump(1200)
+                Assert.Equal(last, Time(form))
+            End Sub)
     End Sub
 
     <Fact>
@@ -109,6 +153,23 @@ Public Class Form1Tests
                 Assert.InRange(frame.Count, 5000, Integer.MaxValue)
                 Pump(1200)
                 Assert.Equal(frame, BluePixels(form))
+                ' It also stops a running animation, whose next frame would clear it.
+                Click(form, "Button2")
+                Click(form, "Button1")
+                frame = BluePixels(form)
+                Pump(1200)
+                Assert.Equal(frame, BluePixels(form))
+            End Sub)
+        ' Looking straight down with x upwards, the grid fills the upper half of the box.
+        OnOwnThread(
+            Sub(form)
+                Fill(form, "3")
+                form.Controls("Thetaa").Text = "0"
+                form.Controls("Phii").Text = "0"
+                Click(form, "Button1")
+                Dim box = form.Controls("PictureBox1")
+                Dim rows = BluePixels(form).Select(Function(place) place \ box.Width).Distinct()
+                Assert.InRange(rows.Count(), box.Height \ 2 - 2, box.Height \ 2 + 2)
             End Sub)
     End Sub
 
@@ -128,6 +189,11 @@ Public Class Form1Tests
                 Assert.Empty(BluePixels(form))
                 Assert.Equal({"5", "5", "25", "20", "1200", "900", "0", "1", " ", " ", " ", " ", " ", " "},
                              names.Select(Function(name) form.Controls(name).Text))
+                Fill(form, "1")
+                Click(form, "Button2")
+                Click(form, "Button6")
+                Pump(1200)
+                Assert.Empty(BluePixels(form))
             End Sub)
     End Sub
 End Class
