@@ -53,16 +53,16 @@ Public Class Wave
         Dim eps As Double = H / d
         Dim xt As Double
         Dim coshSig As Double
-        Dim asechSig As Double
+        Dim sechSig As Double
         Dim z As Double
         ' omega is in radians.
         xt = (x * Math.Cos(omega) + y * Math.Sin(omega))
         ' xt + C*time puts the crest at xt = -C*time, so the wave travels opposite to the omega
         ' direction.
         coshSig = Math.Cosh(Math.Sqrt(3 * H / 4 / (d * d * d)) * (1 - 0.625 * eps) * (xt + C * time))
-        asechSig = 1.0 / coshSig
+        sechSig = 1.0 / coshSig
         ' At the crest sech is 1, so z equals H; elsewhere the eps term lowers the profile.
-        z = asechSig * asechSig * (1.0 - 3 * eps / 4 * (1.0 - asechSig * asechSig)) * H
+        z = sechSig * sechSig * (1.0 - 3 * eps / 4 * (1.0 - sechSig * sechSig)) * H
 
         retZ = z
     End Sub
