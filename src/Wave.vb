@@ -54,17 +54,14 @@ Public Class Wave
         Dim xt As Double
         Dim coshSig As Double
         Dim sechSig As Double
-        Dim z As Double
         ' omega is in radians.
         xt = (x * Math.Cos(omega) + y * Math.Sin(omega))
         ' xt + C*time puts the crest at xt = -C*time, so the wave travels opposite to the omega
         ' direction.
         coshSig = Math.Cosh(Math.Sqrt(3 * H / 4 / (d * d * d)) * (1 - 0.625 * eps) * (xt + C * time))
         sechSig = 1.0 / coshSig
-        ' At the crest sech is 1, so z equals H; elsewhere the eps term lowers the profile.
-        z = sechSig * sechSig * (1.0 - 3 * eps / 4 * (1.0 - sechSig * sechSig)) * H
-
-        retZ = z
+        ' At the crest sech is 1, so retZ equals H; elsewhere the eps term lowers the profile.
+        retZ = sechSig * sechSig * (1.0 - 3 * eps / 4 * (1.0 - sechSig * sechSig)) * H
     End Sub
 
 End Class
